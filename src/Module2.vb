@@ -16,28 +16,32 @@ Module Module2
 	Private error_Renamed As Integer
 	
 	Sub MyWriteCallback(ByVal Itemhandle As Integer, ByRef newValue As Object, ByRef DeviceError As Integer)
-		DeviceError = 0        ' if Error is reported, change to E_FAIL
+		DeviceError = 0        ' set to E_FAIL below when UpdateTag reports an error
 		' These are separate Ifs, so an unmatched handle changes nothing and equal handles would
 		' each be updated.
 		If Itemhandle = TagHandle(0) Then
 			'Commit to OPC Int variable, returns nonzero (failure) if OS cannot set value.
 			Form1.DefInstance.TAG1.Text = CStr(newValue)
 			error_Renamed = UpdateTag(TagHandle(0), newValue, 192)
+			If error_Renamed <> 0 Then DeviceError = &H80004005 ' E_FAIL
 		End If
 		If Itemhandle = TagHandle(1) Then
 			'Commit to OPC Single variable, returns nonzero (failure) if OS cannot set value.
 			Form1.DefInstance.Tag2.Text = CStr(newValue)
 			error_Renamed = UpdateTag(TagHandle(1), newValue, 192)
+			If error_Renamed <> 0 Then DeviceError = &H80004005 ' E_FAIL
 		End If
 		If Itemhandle = TagHandle(2) Then
 			'Commit a boolean to a string
 			Form1.DefInstance.Tag3.Text = CStr(newValue)
 			error_Renamed = UpdateTag(TagHandle(2), newValue, 192)
+			If error_Renamed <> 0 Then DeviceError = &H80004005 ' E_FAIL
 		End If
 		If Itemhandle = TagHandle(3) Then
 			'Commit a boolean to a String
 			Form1.DefInstance.Tag4.Text = CStr(newValue)
 			error_Renamed = UpdateTag(TagHandle(3), newValue, 192)
+			If error_Renamed <> 0 Then DeviceError = &H80004005 ' E_FAIL
 		End If
 	End Sub
 	Sub MyUnknownItemCallback(ByRef Path As Byte, ByRef Item As Byte)
