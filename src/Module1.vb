@@ -8,8 +8,6 @@ Imports System.Runtime.InteropServices
 ''' </summary>
 Module Module1
 	
-	Public SizeConst As Integer
-	
 	'Initialization
 	Declare Function WtHDAClientRevision Lib "WtHDAclient" Alias "_WtHDAClientRevision@0" () As Short
 	Declare Function WtHDAClientCoInit Lib "WtHDAclient" Alias "_WtHDAClientCoInit@0" () As Integer
