@@ -33,16 +33,14 @@ Friend Class Form1
     End Sub
 
     Private Sub Form1_Closing(ByVal eventSender As System.Object, ByVal eventArgs As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
-        Dim Cancel As Short = eventArgs.Cancel
         ' disconnect before closing the HDA object
         If ServerHandle <> -1 Then
-            Cancel = True
+            eventArgs.Cancel = True
             DisconnectHDA(ServerHandle)
             ServerHandle = -1
             'Disconnect timer.
             Timer1.Enabled = True
         End If
-        eventArgs.Cancel = Cancel
     End Sub
 
     Private Sub Timer1_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Timer1.Tick
