@@ -56,7 +56,7 @@ Friend Class ItemForm
 		Dim Index1 As Object
 		
 		For Index = 0 To nItems - 1
-			Err.Number = GetHDAItemName((Form1.DefInstance.ServerHandle), Index, ItemName(0), 100)
+			Err.Number = GetHDAItemName(Form1.DefInstance.ServerHandle, Index, ItemName(0), 100)
 			TempString = ""
 			For Index1 = 0 To 99
 				TempString = TempString & Chr(ItemName(Index1))
